@@ -517,6 +517,7 @@ Imports System.Runtime.InteropServices
 
             LockedNode.ImageIndex = 2
             LockedNode.SelectedImageIndex = 2
+            LockedNode.Checked = True
 
             ' While a lock is active the checker timer stays stopped. The direct call below builds
             ' the locked node's composite once, and nothing rebuilds it on later ticks until
@@ -531,6 +532,7 @@ Imports System.Runtime.InteropServices
             'if unlockit = true then we are unlocking a active locked node
             LockedNode.ImageIndex = 1
             LockedNode.SelectedImageIndex = 1
+            LockedNode.Checked = False
             ' The default node returns to its own icon rather than the application icon.
             If LockedNode.Name = "joymote_default_node" Then
                 LockedNode.ImageIndex = 3
@@ -540,6 +542,27 @@ Imports System.Runtime.InteropServices
             LockedNode = Nothing
             tmrActiveWindowChecker.Start()
         End If
+    End Sub
+
+    Public Sub clearCommandComposite()
+        ' Releases whatever is held on the current composite before dropping it.
+        SyncLock ActiveCommandCompositeLock
+            If ActiveCommandComposite Is Nothing Then Exit Sub
+            SyncLock Controller.ActiveLock
+                If Controller.Active IsNot Nothing Then
+                    For Each b As ButtonData In Controller.Active.GetPressedButtonList()
+                        ActiveCommandComposite.ButtonUp(b.Button)
+                    Next
+                End If
+            End SyncLock
+            ActiveCommandComposite = Nothing
+        End SyncLock
+    End Sub
+
+    Public Sub ChangeCommandComposite(ByVal NewCommandComposite As CommandList)
+        SyncLock ActiveCommandCompositeLock
+            ActiveCommandComposite = NewCommandComposite
+        End SyncLock
     End Sub
 
     Private Sub CheckForDefaultNode()

@@ -1,0 +1,63 @@
+Imports System.Linq
+
+Public Class KeyboardCommandTests
+
+    Private Shared Function Codes(ParamArray codeList() As Keyboard_Command.CommandCode) As List(Of Keyboard_Command.CommandCode)
+        Return New List(Of Keyboard_Command.CommandCode)(codeList)
+    End Function
+
+    ''' <summary>
+    ''' Jobs 9 and 13: one keyboard event per code, in order, pressing or releasing as the code says,
+    ''' whichever list it comes from.
+    ''' </summary>
+    <Fact>
+    Public Sub InputArraysFollowTheCodes()
+        Dim down = Keyboard_Command.CommandsToInputArray(True, Codes(
+            New Keyboard_Command.CommandCode(Keys.ShiftKey, True),
+            New Keyboard_Command.CommandCode(Keys.A, True),
+            New Keyboard_Command.CommandCode(Keys.A, False)))
+        Dim up = Keyboard_Command.CommandsToInputArray(False, Codes(
+            New Keyboard_Command.CommandCode(Keys.Tab, True)))
+
+        Assert.Equal(3, down.Length)
+        Assert.All(down, Sub(i) Assert.Equal(1, i.dwType))
+        Assert.Equal({16, 65, 65}, down.Select(Function(i) CInt(i.mkhi.ki.wVk)))
+        Assert.Equal({0, 0, KEYEVENTF_KEYUP}, down.Select(Function(i) i.mkhi.ki.dwFlags))
+        Assert.Equal(9, CInt(up.Single().mkhi.ki.wVk))
+        Assert.Equal(0, up.Single().mkhi.ki.dwFlags)
+        Assert.Empty(Keyboard_Command.CommandsToInputArray(False, Codes()))
+    End Sub
+
+    ''' <summary>
+    ''' Job 15: a keyboard command saved and loaded by the TreeView keeps its button, codes and
+    ''' repeat, and gets its event arrays back.
+    ''' </summary>
+    <Fact>
+    Public Sub KeyboardCommandSurvivesSaveAndLoad()
+        Dim cmd As New Keyboard_Command With {.ExecuteButton = New ButtonData(3, 0),
+            .ButtonDownCode = Codes(New Keyboard_Command.CommandCode(Keys.Left, True)),
+            .ButtonUpCode = Codes(New Keyboard_Command.CommandCode(Keys.Left, False),
+                                  New Keyboard_Command.CommandCode(Keys.Menu, True))}
+        cmd.Repeat.isEnabled = True
+        cmd.Repeat.Value = 250
+        Dim list As New CommandList With {.Name = "Keys"}
+        list.Commands.Add(cmd)
+        Dim tree As New Joymote.TreeView
+        tree.Nodes.Add(New TreeNode("Keys") With {.Tag = list})
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+
+        Assert.True(tree.SaveToXml(folder, "conf.xml"))
+        Dim loadedTree As New Joymote.TreeView
+        Assert.True(loadedTree.LoadFromXml(Path.Combine(folder, "conf.xml")))
+        Directory.Delete(folder, True)
+
+        Dim loaded As Keyboard_Command = CType(loadedTree.Nodes(0).Tag, CommandList).Commands.Single()
+        Assert.Equal(3, loaded.ExecuteButton.Button)
+        Assert.True(loaded.Repeat.isEnabled)
+        Assert.Equal(250, loaded.Repeat.Value)
+        Assert.Equal({"Left down"}, loaded.ButtonDownCode.Select(Function(c) c.ToString))
+        Assert.Equal({"Left up", "Menu down"}, loaded.ButtonUpCode.Select(Function(c) c.ToString))
+        Assert.Equal(CShort(Keys.Left), loaded.ButtonDownCommand.Single().mkhi.ki.wVk)
+        Assert.Equal({KEYEVENTF_KEYUP, 0}, loaded.ButtonUpCommand.Select(Function(i) i.mkhi.ki.dwFlags))
+    End Sub
+End Class
