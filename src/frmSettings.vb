@@ -41,20 +41,6 @@ Public Class frmSettings
             .SaveToXml()
         End With
 
-        ' What Main_Load sets on the main window from these settings is applied at once. The others
-        ' are read when they are needed: on minimizing, saving, closing, or at the next start.
-        With frmMain.Instance
-            .TopMost = frmMain.Settings.AlwaysOnTop
-            .Splitter.Panel2Collapsed = frmMain.Settings.HideTelemetry
-            .TipsController.Active = frmMain.Settings.ShowTooltips
-            .TipsControlNodes.Active = frmMain.Settings.ShowTooltips
-            .TipsTelemetry.Active = frmMain.Settings.ShowTooltips
-            .treeControlNodes.ShowPlusMinus = frmMain.Settings.AllowTreeCollapse
-            .treeControlNodes.ShowRootLines = frmMain.Settings.AllowTreeCollapse
-            .treeControlNodes.ShowLines = frmMain.Settings.ShowLinesInTree
-            If Not frmMain.Settings.AllowTreeCollapse Then .treeControlNodes.ExpandAll()
-        End With
-
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
