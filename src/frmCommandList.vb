@@ -19,13 +19,17 @@ Public Class frmCommandList
     End Sub
 
     ''' <summary>
-    ''' The list box shows each command by its description (ICommands.ToString).
+    ''' The list box holds the commands themselves; lstCommands_Format shows their descriptions.
     ''' </summary>
     Private Sub RefreshCommands()
         lstCommands.Items.Clear()
         For Each cmd As ICommands In CurrentList.Commands
             lstCommands.Items.Add(cmd)
         Next
+    End Sub
+
+    Private Sub lstCommands_Format(ByVal sender As Object, ByVal e As System.Windows.Forms.ListControlConvertEventArgs) Handles lstCommands.Format
+        e.Value = CType(e.ListItem, ICommands).getDescription()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
