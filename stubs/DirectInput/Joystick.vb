@@ -108,11 +108,13 @@ Namespace SharpDX.DirectInput
 
                     Dim value As Integer = BitConverter.ToInt16(record, 4)
                     Dim number As Integer = record(7)
-                    If (record(6) And &H7F) = 1 Then
+                    ' The initial-state flag (&H80) is dropped: such a record counts as any other.
+                    Dim type As Integer = record(6) And &H7F
+                    If type = 1 Then
                         Add(JoystickOffset.Buttons0 + number, If(value = 0, 0, 128))
-                    ElseIf (record(6) And &H7F) = 2 AndAlso number < 6 Then
+                    ElseIf type = 2 AndAlso number < 6 Then
                         Add(Axes(number), Properties.Range.Minimum + CInt((CLng(value) + 32767) * (Properties.Range.Maximum - Properties.Range.Minimum) \ 65534))
-                    ElseIf (record(6) And &H7F) = 2 AndAlso number < 8 Then
+                    ElseIf type = 2 AndAlso number < 8 Then
                         ' The hat's two axes make POV 0: an angle in hundredths of a degree clockwise
                         ' from up, or -1 when centred.
                         If number = 6 Then hatX = Math.Sign(value) Else hatY = Math.Sign(value)
