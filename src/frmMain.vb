@@ -224,6 +224,7 @@ Imports System.Runtime.InteropServices
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        TrayIcon.Visible = False
         'Shut down the timers
         Controller.StopTimers()
         SuspendCommands()
