@@ -48,7 +48,8 @@ Public Class TreeView
                 MessageBox.Show("Configuration file not found." & Environment.NewLine & Environment.NewLine & "Creating a new one.", "No Configuration File", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
         Else
-            If LoadFromXml(conffilepath) = False Then
+            ' Saving falls back to AppData when this path can't be written, so that copy is read next.
+            If LoadFromXml(conffilepath) = False AndAlso LoadFromXml(conffile) = False Then
                 MessageBox.Show("Configuration file not found." & Environment.NewLine & Environment.NewLine & "Creating a new one.", "No Configuration File", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
         End If
@@ -85,6 +86,8 @@ Public Class TreeView
             cmd = CType(bf.Deserialize(xmltr), TreeViewData)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            xmltr.Close()
+            stream.Close()
             Return False
         End Try
         cmd.PopulateTree(Me)
@@ -161,7 +164,11 @@ Public Class TreeView
             e.Effect = DragDropEffects.None
         End If
         If nd.Level < n.Level Then 'this node is not a sub node
-            If n.FullPath.Contains(nd.FullPath) Then 'this code tests to make sure that the moving node is not a parent of the destination node.
+            Dim ancestor As TreeNode = n.Parent
+            Do Until ancestor Is Nothing OrElse ancestor Is nd
+                ancestor = ancestor.Parent
+            Loop
+            If ancestor Is nd Then 'this code tests to make sure that the moving node is not a parent of the destination node.
                 e.Effect = DragDropEffects.None
                 Exit Sub
             End If

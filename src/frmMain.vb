@@ -233,7 +233,7 @@ Imports System.Runtime.InteropServices
         treeControlNodes.SaveAccordingToSettings()
 
         'Remember window size
-        If Settings.RememberWindowSize Then Settings.MainWindowSize = Me.Size
+        If Settings.RememberWindowSize AndAlso Me.WindowState <> FormWindowState.Minimized Then Settings.MainWindowSize = Me.Size
 
         'Save window location
         If Settings.RememberWindowLocation AndAlso Me.Location.X > 0 AndAlso Me.Location.Y > 0 Then
@@ -417,9 +417,9 @@ Imports System.Runtime.InteropServices
             'check if the selected node contains the active locked node
             'in the case in which the subsequent code is cutting off the branch of the locked node
             If Not LockedNode Is Nothing Then
-                ' Find searches only the nodes below DeleteNode.
+                ' Find searches only the nodes below DeleteNode, so DeleteNode itself is compared apart.
                 Dim Nodes As TreeNode() = DeleteNode.Nodes.Find(LockedNode.Name, True)
-                If Nodes.Length = 1 Then
+                If Nodes.Length = 1 OrElse DeleteNode Is LockedNode Then
                     LockStateUpdate(True)
                 End If
             End If

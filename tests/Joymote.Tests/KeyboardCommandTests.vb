@@ -60,4 +60,45 @@ Public Class KeyboardCommandTests
         Assert.Equal(CShort(Keys.Left), loaded.ButtonDownCommand.Single().mkhi.ki.wVk)
         Assert.Equal({KEYEVENTF_KEYUP, 0}, loaded.ButtonUpCommand.Select(Function(i) i.mkhi.ki.dwFlags))
     End Sub
+
+    ''' <summary>
+    ''' Job 9: selecting a key in one list clears the other list's selection, and the move buttons
+    ''' then act on the new selection.
+    ''' </summary>
+    <Fact>
+    Public Sub SelectingInOneKeyListLeavesTheMoveButtonsToIt()
+        Dim f As New frmCommand(Nothing, New List(Of ICommands))
+        f.Show()
+        f.lstButtonDown.Items.AddRange({New Keyboard_Command.CommandCode(Keys.A, True),
+                                        New Keyboard_Command.CommandCode(Keys.A, False)})
+        f.lstButtonUp.Items.Add(New Keyboard_Command.CommandCode(Keys.B, True))
+        f.lstButtonUp.SelectedIndex = 0
+        f.lstButtonDown.SelectedIndex = 0
+        Dim upSelection As Object = f.lstButtonUp.SelectedItem, moveDown As Boolean = f.btnMoveDown.Enabled
+        f.Close()
+
+        Assert.Null(upSelection)
+        Assert.True(moveDown)
+    End Sub
+
+    ''' <summary>
+    ''' Job 10: the Mouse tab chosen without a click, as the keyboard does, resizes the form and
+    ''' refuses OK until a mouse action is chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub MouseTabChosenByKeyboardNeedsAnAction()
+        Dim cmd As New Keyboard_Command With {.ExecuteButton = New ButtonData(1, 0),
+            .ButtonDownCode = Codes(New Keyboard_Command.CommandCode(Keys.A, True))}
+        cmd.Repeat.Value = 250
+        Dim f As New frmCommand(cmd, New List(Of ICommands) From {cmd})
+        f.Show()
+        Dim okOnKeyboard As Boolean = f.btnOK.Enabled
+        f.tabCommands.SelectedIndex = ICommands.eCommandTypes.Mouse
+        Dim okOnMouse As Boolean = f.btnOK.Enabled, height As Integer = f.Height
+        f.Close()
+
+        Assert.True(okOnKeyboard)
+        Assert.False(okOnMouse)
+        Assert.Equal(352, height)
+    End Sub
 End Class

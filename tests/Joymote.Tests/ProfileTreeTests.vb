@@ -57,14 +57,14 @@ Public Class ProfileTreeTests
 
     ''' <summary>
     ''' Jobs 4 and 6: a command deleted and the name changed in frmCommandList, then Cancel: the
-    ''' node and its list come back as they were.
+    ''' node and its list come back as they were, two commands on one button included.
     ''' </summary>
     <Fact>
     Public Sub CommandListEditedThenCancelledComesBackAsItWas()
         frmMain.Instance = New frmMain
-        Dim first As ICommands = Cmd(1), second As ICommands = Cmd(2)
+        Dim first As ICommands = Cmd(1), second As ICommands = Cmd(2), third As ICommands = Cmd(2)
         Dim list As New CommandList With {.Name = "Games"}
-        list.Commands.AddRange({first, second})
+        list.Commands.AddRange({first, second, third})
         Dim node As New TreeNode("Games") With {.Tag = list}
 
         Dim listedAfterDelete As Integer = -1
@@ -78,11 +78,32 @@ Public Class ProfileTreeTests
             End Sub)
         CommandList.Edit(node, Nothing)
 
-        Assert.Equal(1, listedAfterDelete)
+        Assert.Equal(2, listedAfterDelete)
         Assert.Equal("Games", node.Text)
         Dim restored As CommandList = node.Tag
         Assert.Equal("Games", restored.Name)
-        Assert.Equal({first, second}, restored.Commands)
+        Assert.Equal({first, second, third}, restored.Commands)
+    End Sub
+
+    ''' <summary>
+    ''' Job 7: deleting the locked application, once confirmed, unlocks it.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletingTheLockedApplicationUnlocksIt()
+        Dim main As New frmMain
+        frmMain.Instance = main
+        Dim appNode As New TreeNode("Editor") With {.Name = "gedit",
+            .Tag = New App With {.Name = "Editor", .Process = "gedit"}}
+        main.treeControlNodes.Nodes.Add(appNode)
+        main.treeControlNodes.SelectedNode = appNode
+        main.btnLock_Click(Nothing, Nothing)
+
+        OnDialog(Of Form)(Sub(f) f.DialogResult = DialogResult.Yes)
+        main.btnDelete.PerformClick()
+
+        Assert.Empty(main.treeControlNodes.Nodes)
+        Assert.Null(main.LockedNode)
+        Assert.True(main.tmrActiveWindowChecker.Enabled)
     End Sub
 
     ''' <summary>

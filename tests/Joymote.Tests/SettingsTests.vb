@@ -59,4 +59,34 @@ Public Class SettingsTests
         ' The next use of the default instance gets a fresh form, without this tree.
         main.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' Job 15: with SaveToAppData off, a configuration that saving had to put in AppData, the
+    ''' working folder not being writable, is found there at the next start.
+    ''' </summary>
+    <Fact>
+    Public Sub ConfigurationSavedToAppDataInsteadIsLoadedFromThere()
+        Dim saved As New Joymote.TreeView
+        saved.Nodes.Add(New TreeNode("Kept") With {.Tag = New CommandList With {.Name = "Kept"}})
+        Assert.True(saved.SaveToXml(Settings.AppDataPath, "Fallback.xml"))
+        Dim configurationFile As String = frmMain.Settings.ConfigurationFile, toAppData As Boolean = frmMain.Settings.SaveToAppData
+        Dim folder As String = Environment.CurrentDirectory
+        frmMain.Settings.ConfigurationFile = "Fallback.xml"
+        frmMain.Settings.SaveToAppData = False
+        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        ' A configuration not found is said in a message box: close it.
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).ToList().ForEach(Sub(f) f.Close())
+        closer.Start()
+
+        Dim loaded As New Joymote.TreeView
+        loaded.LoadFromDefaultLocations()
+        closer.Stop()
+        Environment.CurrentDirectory = folder
+        frmMain.Settings.ConfigurationFile = configurationFile
+        frmMain.Settings.SaveToAppData = toAppData
+        File.Delete(Path.Combine(Settings.AppDataPath, "Fallback.xml"))
+
+        Assert.Equal("Kept", Assert.Single(loaded.Nodes.Cast(Of TreeNode)).Text)
+    End Sub
 End Class
