@@ -66,7 +66,7 @@ Public Class ControllerTests
     End Function
 
     ''' <summary>
-    ''' Jobs 2 and 13: a button held on the active controller reaches its command as ButtonDown and
+    ''' A button held on the active controller reaches its command as ButtonDown and
     ''' shows in the telemetry; its release reaches it as ButtonUp.
     ''' </summary>
     <Fact>
@@ -84,7 +84,7 @@ Public Class ControllerTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 9 and 13: the hat turning from right to up-right presses POV 1 Up-Right (bind code
+    ''' The hat turning from right to up-right presses POV 1 Up-Right (bind code
     ''' 10000 + 4500), and turning on to up releases it.
     ''' </summary>
     <Fact>
@@ -103,7 +103,7 @@ Public Class ControllerTests
     End Sub
 
     ''' <summary>
-    ''' Job 3: the controller check activates the default controller once its device appears, and
+    ''' The controller check activates the default controller once its device appears, and
     ''' selects it in the combo box.
     ''' </summary>
     <Fact>

@@ -7,7 +7,7 @@ Public Class KeyboardCommandTests
     End Function
 
     ''' <summary>
-    ''' Jobs 9 and 13: one keyboard event per code, in order, pressing or releasing as the code says,
+    ''' One keyboard event per code, in order, pressing or releasing as the code says,
     ''' whichever list it comes from.
     ''' </summary>
     <Fact>
@@ -29,7 +29,7 @@ Public Class KeyboardCommandTests
     End Sub
 
     ''' <summary>
-    ''' Job 15: a keyboard command saved and loaded by the TreeView keeps its button, codes and
+    ''' A keyboard command saved and loaded by the TreeView keeps its button, codes and
     ''' repeat, and gets its event arrays back.
     ''' </summary>
     <Fact>
@@ -62,7 +62,7 @@ Public Class KeyboardCommandTests
     End Sub
 
     ''' <summary>
-    ''' Job 9: selecting a key in one list clears the other list's selection, and the move buttons
+    ''' Selecting a key in one list clears the other list's selection, and the move buttons
     ''' then act on the new selection.
     ''' </summary>
     <Fact>
@@ -82,7 +82,7 @@ Public Class KeyboardCommandTests
     End Sub
 
     ''' <summary>
-    ''' Job 10: the Mouse tab chosen without a click, as the keyboard does, resizes the form and
+    ''' The Mouse tab chosen without a click, as the keyboard does, resizes the form and
     ''' refuses OK until a mouse action is chosen.
     ''' </summary>
     <Fact>

@@ -21,7 +21,7 @@ Public Class ProfileTreeTests
     End Function
 
     ''' <summary>
-    ''' Job 5: New > Application refuses an empty process and the Default node's, strips ".exe",
+    ''' New > Application refuses an empty process and the Default node's, strips ".exe",
     ''' and adds the node under the selected command list, found by its process.
     ''' </summary>
     <Fact>
@@ -56,7 +56,7 @@ Public Class ProfileTreeTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 4 and 6: a command deleted and the name changed in frmCommandList, then Cancel: the
+    ''' A command deleted and the name changed in frmCommandList, then Cancel: the
     ''' node and its list come back as they were, two commands on one button included.
     ''' </summary>
     <Fact>
@@ -86,7 +86,7 @@ Public Class ProfileTreeTests
     End Sub
 
     ''' <summary>
-    ''' Job 7: deleting the locked application, once confirmed, unlocks it.
+    ''' Deleting the locked application, once confirmed, unlocks it.
     ''' </summary>
     <Fact>
     Public Sub DeletingTheLockedApplicationUnlocksIt()
@@ -107,7 +107,7 @@ Public Class ProfileTreeTests
     End Sub
 
     ''' <summary>
-    ''' Job 12: the application's ancestor lists make the composite, the nearer list winning a
+    ''' The application's ancestor lists make the composite, the nearer list winning a
     ''' button; the application is found by its process (here through the lock).
     ''' </summary>
     <Fact>

@@ -3,7 +3,7 @@ Imports System.Drawing
 Public Class SettingsTests
 
     ''' <summary>
-    ''' Job 17: settings written by SaveToXml come back from LoadFromXml.
+    ''' Settings written by SaveToXml come back from LoadFromXml.
     ''' </summary>
     <Fact>
     Public Sub SettingsAreSavedAndLoadedBack()
@@ -31,7 +31,7 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' Jobs 14 and 15: an application locked from the tree is saved with the configuration and,
+    ''' An application locked from the tree is saved with the configuration and,
     ''' with SaveLockedApplication on, is locked again when the configuration is loaded.
     ''' </summary>
     <Fact>
@@ -61,7 +61,7 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' Job 15: with SaveToAppData off, a configuration that saving had to put in AppData, the
+    ''' With SaveToAppData off, a configuration that saving had to put in AppData, the
     ''' working folder not being writable, is found there at the next start.
     ''' </summary>
     <Fact>

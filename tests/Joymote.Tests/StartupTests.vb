@@ -4,7 +4,7 @@
 Public Class StartupTests
 
     ''' <summary>
-    ''' Job 1: MyApplication opens frmMain; on a first start the settings are written at once, the
+    ''' MyApplication opens frmMain; on a first start the settings are written at once, the
     ''' Default node is added, and closing writes the configuration holding it.
     ''' </summary>
     <Fact>
