@@ -47,7 +47,7 @@
     ''' </summary>
     Private Shared Function ExistingProcesses(ByVal Tree As TreeView, ByVal Skip As TreeNode) As List(Of String)
         Dim Names As New List(Of String)
-        For Each n As TreeNode In Tree.FindMatches(AddressOf frmMain.Instance.isProcessList)
+        For Each n As TreeNode In Tree.FindMatches(AddressOf frmMain.Instance.isProcessNode)
             If n IsNot Skip Then Names.Add(CType(n.Tag, App).Process)
         Next
         Return Names

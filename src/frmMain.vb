@@ -39,7 +39,7 @@ Imports System.Runtime.InteropServices
     End Function
 
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Frmmain.Instance = Me
+        frmMain.Instance = Me
         Settings.SaveToXml()
 
         'Start in tray
@@ -126,14 +126,14 @@ Imports System.Runtime.InteropServices
     Public Sub ActiveWindowChecker() Handles tmrActiveWindowChecker.Tick
         Dim processid As Integer
         Dim hwnd As IntPtr = GetForegroundWindow()
-        Frmmain.GetWindowThreadProcessId(hwnd, processid)
-        Dim localByName As Process
+        frmMain.GetWindowThreadProcessId(hwnd, processid)
+        Dim foregroundProcess As Process
         Dim currentProcess As String
 
         'Get ID of the active window
         Try
-            localByName = Process.GetProcessById(processid)
-            currentProcess = localByName.ProcessName
+            foregroundProcess = Process.GetProcessById(processid)
+            currentProcess = foregroundProcess.ProcessName
         Catch ex As Exception
             Exit Sub
         End Try
@@ -249,8 +249,6 @@ Imports System.Runtime.InteropServices
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim mydocs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), Application.ProductName)
-
         'Save tree structure
         treeControlNodes.SaveAccordingToSettings()
 
@@ -337,7 +335,7 @@ Imports System.Runtime.InteropServices
         End If
     End Sub
 
-    Public Function isProcessList(ByVal Node As System.Windows.Forms.TreeNode) As Boolean
+    Public Function isProcessNode(ByVal Node As System.Windows.Forms.TreeNode) As Boolean
         'is the tag a App?
         If Not Node.Tag Is Nothing AndAlso Node.Tag.GetType Is GetType(Joymote.App) Then Return True
         Return False
@@ -348,7 +346,7 @@ Imports System.Runtime.InteropServices
         ' go with Clear, and their handlers go with them.
         btnTrayLock.DropDownItems.Clear()
         ' find all the "processes"
-        Dim matches As List(Of TreeNode) = treeControlNodes.FindMatches(AddressOf isProcessList, Nothing)
+        Dim matches As List(Of TreeNode) = treeControlNodes.FindMatches(AddressOf isProcessNode, Nothing)
         ' add process entries on sub menu
         For Each n As TreeNode In matches
             Dim menu As ToolStripItem = btnTrayLock.DropDownItems.Add(n.Text)
