@@ -151,8 +151,7 @@ Imports System.Runtime.InteropServices
 
 
     Public Overrides Function getDescription() As String
-        Dim sTmp As String = ""
-        sTmp = "Mouse: " & ButtonToString(ExecuteButton) & " executes "
+        Dim sTmp As String = "Mouse: " & ButtonToString(ExecuteButton) & " executes "
         If MoveHorizontal = True Then
             sTmp &= "[Mouse Horizontal Move @ " & Speed.ToString & "] "
 

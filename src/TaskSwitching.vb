@@ -8,12 +8,12 @@ Public Class TaskSwitching
     ''' Each array holds one key event for SendInput, built once per instance and marked not to be
     ''' serialized.
     ''' </summary>
-    <NonSerializedAttribute()> Private alt_down() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(18, True)}
-    <NonSerializedAttribute()> Private alt_up() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(18, False)}
-    <NonSerializedAttribute()> Private win_down() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(91, True)}
-    <NonSerializedAttribute()> Private win_up() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(91, False)}
-    <NonSerializedAttribute()> Private tab_down() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(9, True)}
-    <NonSerializedAttribute()> Private tab_up() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(9, False)}
+    <NonSerializedAttribute()> Private alt_down() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(Keys.Menu, True)}
+    <NonSerializedAttribute()> Private alt_up() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(Keys.Menu, False)}
+    <NonSerializedAttribute()> Private win_down() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(Keys.LWin, True)}
+    <NonSerializedAttribute()> Private win_up() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(Keys.LWin, False)}
+    <NonSerializedAttribute()> Private tab_down() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(Keys.Tab, True)}
+    <NonSerializedAttribute()> Private tab_up() As InputConstants.INPUT = New InputConstants.INPUT() {InputConstants.CreateInput(Keys.Tab, False)}
 
 
     <NonSerializedAttribute()> Private isExecuting As Boolean = False
@@ -85,8 +85,7 @@ Public Class TaskSwitching
     End Property
 
     Public Overrides Function getDescription() As String
-        Dim sTmp As String = "Special: " & ButtonToString(ExecuteButton) & " executes Task Switching"
-        Return sTmp
+        Return "Special: " & ButtonToString(ExecuteButton) & " executes Task Switching"
     End Function
 
     Public Overrides Function ToString() As String
