@@ -37,10 +37,10 @@ Public Class Settings
     ''' Shared initializer, before any window, so it shows no message.
     ''' </summary>
     Public Shared Function LoadFromXml() As Settings
-        Dim bf As New XmlSerializer(GetType(Settings))
+        Dim serializer As New XmlSerializer(GetType(Settings))
         Try
             Using stream As New FileStream(SettingsFile, FileMode.Open)
-                Return CType(bf.Deserialize(stream), Settings)
+                Return CType(serializer.Deserialize(stream), Settings)
             End Using
         Catch ex As Exception
             Return New Settings
@@ -48,11 +48,11 @@ Public Class Settings
     End Function
 
     Public Sub SaveToXml()
-        Dim bf As New XmlSerializer(GetType(Settings))
+        Dim serializer As New XmlSerializer(GetType(Settings))
         ' Does nothing when the folder already exists.
         Directory.CreateDirectory(AppDataPath)
         Using filestream As New StreamWriter(SettingsFile)
-            bf.Serialize(filestream, Me)
+            serializer.Serialize(filestream, Me)
         End Using
     End Sub
 End Class

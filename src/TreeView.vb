@@ -70,7 +70,7 @@ Public Class TreeView
         End If
     End Sub
     Public Function LoadFromXml(ByVal path As String) As Boolean
-        Dim bf As New XmlSerializer(GetType(TreeViewData))
+        Dim serializer As New XmlSerializer(GetType(TreeViewData))
         Dim stream As FileStream
         Try
             stream = New FileStream(path, FileMode.Open)
@@ -81,23 +81,23 @@ Public Class TreeView
         ' Setting the resolver to Nothing stops the reader from fetching any external DTDs or
         ' entities the file refers to.
         xmltr.XmlResolver = Nothing
-        Dim cmd As TreeViewData
+        Dim treeData As TreeViewData
         Try
-            cmd = CType(bf.Deserialize(xmltr), TreeViewData)
+            treeData = CType(serializer.Deserialize(xmltr), TreeViewData)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             xmltr.Close()
             stream.Close()
             Return False
         End Try
-        cmd.PopulateTree(Me)
+        treeData.PopulateTree(Me)
         xmltr.Close()
         stream.Close()
         stream = Nothing
         Return True
     End Function
     Public Function SaveToXml(ByVal path As String, ByVal filename As String) As Boolean
-        Dim bf As New XmlSerializer(GetType(TreeViewData))
+        Dim serializer As New XmlSerializer(GetType(TreeViewData))
         Dim filestream As StreamWriter
         Dim fileloc As String = System.IO.Path.Combine(path, filename)
         Try
@@ -120,7 +120,7 @@ Public Class TreeView
             MessageBox.Show("Could not save configuration. " & ex.Message)
             Return False
         End Try
-        bf.Serialize(filestream, New TreeViewData(Me))
+        serializer.Serialize(filestream, New TreeViewData(Me))
         filestream.Close()
         Return True
     End Function
